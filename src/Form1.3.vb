@@ -305,7 +305,7 @@ Partial Public Class Form1
     End Function
 
     Private Sub ToolButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolButton2.Click
-        Me.RoomAdd()
+        Me.ReserveRoomsToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub RoomAddToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RoomAddToolStripMenuItem.Click

@@ -1198,7 +1198,6 @@ Partial Class Form1
         'DateTimePicker1
         '
         Me.DateTimePicker1.Location = New System.Drawing.Point(136, 15)
-        Me.DateTimePicker1.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DateTimePicker1.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(240, 20)

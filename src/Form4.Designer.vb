@@ -513,7 +513,6 @@ Partial Class Form4
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         'DateTimePicker1
         Me.DateTimePicker1.Location = New System.Drawing.Point(100, 60)
-        Me.DateTimePicker1.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DateTimePicker1.MinDate = New Date(2012, 5, 1, 0, 0, 0, 0)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(240, 20)

@@ -349,8 +349,8 @@ Public Class Form7
 
         'Permission to update
         Dim updateCode As Boolean = False
-        ' When set007 is "1" the confirmation is skipped.
-        If B02_Read.set007 = "1" Then
+        ' When set010 ("don't prompt when updating a room name") is "1" the confirmation is skipped.
+        If B02_Read.set010 = "1" Then
             updateCode = True
         Else
             If MessageBox.Show("Are you sure you want to update this room record?", _

@@ -781,6 +781,8 @@ Public Class Form8
                 Form9.HourBoxF2.Text = d
                 Form9.Label8.Text = "AM"
             End If
+            ' The labels were set after the hour boxes, so the span is recomputed from what Form9 shows.
+            Form9.tValid()
 
             ' ***************************************
             ' SearchRooms

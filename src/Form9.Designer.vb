@@ -556,7 +556,6 @@ Partial Class Form9
         'DateTimePicker1
         '
         Me.DateTimePicker1.Location = New System.Drawing.Point(100, 40)
-        Me.DateTimePicker1.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DateTimePicker1.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.DateTimePicker1.Name = "DateTimePicker1"
         Me.DateTimePicker1.Size = New System.Drawing.Size(220, 20)
@@ -565,7 +564,6 @@ Partial Class Form9
         'DateTimePicker2
         '
         Me.DateTimePicker2.Location = New System.Drawing.Point(100, 70)
-        Me.DateTimePicker2.MaxDate = New Date(2020, 12, 31, 0, 0, 0, 0)
         Me.DateTimePicker2.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.DateTimePicker2.Name = "DateTimePicker2"
         Me.DateTimePicker2.Size = New System.Drawing.Size(220, 20)
