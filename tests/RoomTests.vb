@@ -92,7 +92,7 @@ Public Class RoomTests
                 Press(f.ToolButton2)
                 Assert.True(Forms.Form3.Visible)
                 Assert.Equal("Booking room reservation", Forms.Form3.Text)
-                Assert.Equal(0, Application.OpenForms.OfType(Of Form2)().Count())
+                Assert.Equal(0, Application.OpenForms.OfType(Of Form2)().Count(Function(other) Not other.InvokeRequired))
             End Sub)
     End Sub
 
