@@ -134,11 +134,13 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub MovingTheWindow_WritesItsPlace_ForTheNextLoad()
+    Public Sub MovingAndResizingTheWindow_WriteItsPlaceAndSize_ForTheNextLoad()
         Run(Sub(f)
                 f.Left = 420 : f.Top = 310
+                f.Size = New Size(900, 640)
+                GetType(Form).GetMethod("OnResizeEnd", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
                 ReadSettings()
-                Assert.Equal({"420", "310"}, {set0a, set0b})
+                Assert.Equal({"420", "310", "900", "640"}, {set0a, set0b, set0c, set0d})
                 f.Left = -40
                 ReadSettings()
                 Assert.Equal({"360", "240"}, {set0a, set0b})
