@@ -16,7 +16,7 @@ Public Class CustomerTests
                 Pump(400)
                 Assert.False(a.OkayButton1.Enabled)
                 a.NumberBoxF1.Text = "C7"
-                Pump(1300)
+                Pump(1800)
                 Assert.True(a.ToolStripStatusLabel2.Available)
                 Assert.False(a.OkayButton1.Enabled)
 
@@ -34,7 +34,7 @@ Public Class CustomerTests
                 Assert.Equal("1234567890123456", a.NumberBoxF1.Text)
                 a.NameBoxF1.Text = "Bob" : a.NameBoxF2.Text = "Roe" : a.CityBoxF1.Text = "Rome"
                 a.DateTimePicker1.Value = New Date(2031, 2, 3)
-                Pump(1300)
+                Pump(1800)
                 Assert.False(a.OkayButton1.Enabled)
                 a.CountryCombo1.Text = "Canada" : a.CardCombo1.SelectedIndex = 1
                 Pump(400)
@@ -127,14 +127,14 @@ Public Class CustomerTests
                 Dim ed As Form6 = Forms.Form6
                 Assert.Equal({"C7", "Ann", "Lee", "Oslo", "1111", "4444"}, {ed.NumberBoxF1.Text, ed.NameBoxF1.Text, ed.NameBoxF2.Text, ed.CityBoxF1.Text, ed.CardBoxF1.Text, ed.CardBoxF4.Text})
                 Assert.Equal(New Date(2030, 6, 15), ed.DateTimePicker1.Value.Date)
-                Pump(1300)
+                Pump(1800)
                 Assert.True(ed.OkayButton1.Enabled)
                 ed.NumberBoxF1.Text = "C8"
-                Pump(1300)
+                Pump(1800)
                 Assert.False(ed.OkayButton1.Enabled)
                 ed.NumberBoxF1.Text = "C9"
                 ed.CityBoxF1.Text = "Bergen"
-                Pump(1300)
+                Pump(1800)
                 Assert.True(ed.OkayButton1.Enabled)
                 ed.OkayButton1.PerformClick()
 

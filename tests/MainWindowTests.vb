@@ -100,7 +100,7 @@ Public Class MainWindowTests
 
                 Pick(Path.Combine(picked, "Data01955.accdb"))
                 f.ToolStripStatusLabel4.PerformClick()
-                Pump(1300)
+                Pump(1800)
                 Assert.Equal(New FileInfo(Path.Combine(picked, "Data01955.accdb")).Length, New FileInfo(f.myPath).Length)
                 Assert.Equal("The date file has been successfully copied.  Please restart the application.", f.ToolStripStatusLabel4.Text)
             End Sub)

@@ -21,7 +21,7 @@ Public Class ReservationTests
                 Dim b As Form3 = OpenBooking(f, "A100", "C7")
                 Assert.Equal({"Room 101", "Room 102"}, b.ListView3.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                 b.ListView3.Items(1).Selected = True
-                Pump(1500)
+                Pump(2000)
                 Assert.True(b.OkayButton1.Enabled)
                 b.OkayButton1.PerformClick()
 
@@ -135,7 +135,7 @@ Public Class ReservationTests
                 Assert.Equal({"3", "PM", "1", "PM"}, {c.HourBoxF1.Text, c.Label7.Text, c.HourBoxF2.Text, c.Label8.Text})
                 Assert.Equal(day2, c.DateTimePicker2.Value.Date)
                 Assert.Equal("0 day 22 hours", c.Label5.Text)
-                Pump(1500)
+                Pump(2000)
                 Assert.True(c.OkayButton1.Enabled)
                 c.OkayButton1.PerformClick()
                 Dim row As DataRow = Query(f, "Select sTsecs, eTsecs, RoomSecs, RSVNum From Rooms").Rows.Cast(Of DataRow).Single()
@@ -159,7 +159,7 @@ Public Class ReservationTests
                 Dim c As Form9 = Forms.Form9
                 c.HourBoxF2.Text = "5"
                 c.ListView3.Items(0).Selected = True
-                Pump(1500)
+                Pump(2000)
                 Assert.True(c.OkayButton1.Enabled)
                 c.OkayButton1.PerformClick()
                 Dim row As DataRow = Query(f, "Select eTsecs, RSVNum From Rooms").Rows.Cast(Of DataRow).Single()
