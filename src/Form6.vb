@@ -1304,30 +1304,6 @@ Public Class Form6
         Return True
     End Function
 
-    ''' <summary>
-    ''' Builds a string from the current year, month, day, hour, minute and second, followed by
-    ''' characters taken from Environment.TickCount. None of the date and time parts is zero-padded,
-    ''' so the length varies: a one-digit month or minute adds one character, a two-digit one adds
-    ''' two.
-    ''' </summary>
-    Function GetTSecs() As String
-        Dim TmpStr As String
-        Dim tcount As Long
-        Dim d1 As Date
-        tcount = Environment.TickCount
-        d1 = System.DateTime.Now
-
-        ' A tick count below 100 gets a leading "0": 42 becomes "042", but 7 becomes only "07".
-        If tcount < 100 Then
-            TmpStr = d1.Year & d1.Month & d1.Day & d1.Hour & d1.Minute & d1.Second & "0" & tcount
-        Else
-            ' Otherwise only the last three digits are kept: a tick count of 123456789 contributes
-            ' "789".
-            TmpStr = d1.Year & d1.Month & d1.Day & d1.Hour & d1.Minute & d1.Second & Strings.Right(tcount, 3)
-        End If
-        Return TmpStr
-
-    End Function
     '   UPDATE THE CUSTOMER RECORD...
     Private Sub OkayButton1_Click(sender As System.Object, e As System.EventArgs) Handles OkayButton1.Click
         ' The Finally block closes this window and signals Form1 whether the update succeeded or

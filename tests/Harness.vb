@@ -54,7 +54,7 @@ Module Harness
 
     Private Function Prepare() As Form1
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Path.GetTempPath(), "rsv123-" & Guid.NewGuid().ToString("N")))
-        Dim f As Form1 = RSV123.My.MyProject.Forms.Form1
+        Dim f As Form1 = Forms.Form1
         Directory.CreateDirectory(ProgramFolder(f))
         CreateSettings()
         f.settingsxml1 = Path.Combine(ProgramFolder(f), "Rooms.xml")
