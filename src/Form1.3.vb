@@ -28,12 +28,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Polls the active control and keeps both sets of clipboard items in step. Copy and Cut are
-    ''' enabled only when more than one character is selected. For a TextBox, Cut and Paste also
+    ''' enabled only when some text is selected. For a TextBox, Cut and Paste also
     ''' require it to be editable.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If TypeOf Me.ActiveControl Is TextBox Then
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then : CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True
+            If CType(Me.ActiveControl, TextBox).SelectionLength > 0 Then : CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True
                 If Not CType(Me.ActiveControl, TextBox).ReadOnly Then CutToolStripMenuItem.Enabled = True : CutToolStripMenuItem1.Enabled = True Else CutToolStripMenuItem.Enabled = False : CutToolStripMenuItem1.Enabled = False
             Else : CopyToolStripMenuItem.Enabled = False : CopyToolStripMenuItem1.Enabled = False : CutToolStripMenuItem.Enabled = False : CutToolStripMenuItem1.Enabled = False
             End If
@@ -44,7 +44,7 @@ Partial Public Class Form1
             If CType(Me.ActiveControl, TextBox).TextLength >= 1 Then SelectAllToolStripMenuItem.Enabled = True : SelectAllToolStripMenuItem1.Enabled = True Else SelectAllToolStripMenuItem.Enabled = False : SelectAllToolStripMenuItem1.Enabled = False
 
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then : CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True : CutToolStripMenuItem.Enabled = True : CutToolStripMenuItem1.Enabled = True
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 0 Then : CopyToolStripMenuItem.Enabled = True : CopyToolStripMenuItem1.Enabled = True : CutToolStripMenuItem.Enabled = True : CutToolStripMenuItem1.Enabled = True
             Else : CopyToolStripMenuItem.Enabled = False : CopyToolStripMenuItem1.Enabled = False : CutToolStripMenuItem.Enabled = False : CutToolStripMenuItem1.Enabled = False
             End If
             If Clipboard.ContainsText Then
@@ -164,7 +164,7 @@ Partial Public Class Form1
 
             Catch ex As IO.FileNotFoundException : MsgBox(AppTitle & " cannot locate the selected file.")
             Catch ex As IO.FileLoadException : MsgBox(AppTitle & " cannot load the selected file.")
-            Catch ex As Exception
+            Catch ex As Exception : MsgBox("An error has occurred: " & ex.Message)
             End Try
         End If
     End Sub
@@ -294,7 +294,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Function GetTSecs() As String
         Dim TSecs As String
-        Dim TC As Long = System.Environment.TickCount
+        Dim TC As Long = System.Environment.TickCount And Integer.MaxValue
         Dim CurrentTime As DateTime = DateTime.Now
         ' A TickCount below 100 is prefixed with "0", so 57 becomes "057".
         If TC < 100 Then
@@ -345,7 +345,7 @@ Partial Public Class Form1
     ''' Writes every row of ListView2 to settingsxml1 as a Rooms array. The column order here must
     ''' match RoomsLoad. With an empty list, y1 is -1 and rm is a zero-length array, so an empty
     ''' list is written. Each row needs at least eight subitems; any exception skips the write and
-    ''' the status label.
+    ''' the status label, and is shown in a message box.
     ''' </summary>
     Public Sub RoomsSave()
         Try
@@ -369,7 +369,7 @@ Partial Public Class Form1
             sd.Serialize(fs, rm) : fs.Close()
             ' StatusL1 hides the label again on its first tick.
             Me.ToolStripStatusLabel1.Visible = True : StatusL1.Enabled = True
-        Catch ex As Exception
+        Catch ex As Exception : MsgBox("An error has occurred: " & ex.Message)
         End Try
     End Sub
 
@@ -378,6 +378,7 @@ Partial Public Class Form1
     End Sub
 
     Public Sub RoomsLoad()
+        Dim fs As System.IO.FileStream = Nothing
         Try
             ' The list is cleared before reading, so a failed load leaves it empty or holding the
             ' rows read so far.
@@ -385,7 +386,7 @@ Partial Public Class Form1
             Dim m As Rooms
             Dim dsd As System.Xml.Serialization.XmlSerializer
             dsd = New System.Xml.Serialization.XmlSerializer(GetType(Rooms()))
-            Dim fs As System.IO.FileStream = New System.IO.FileStream(settingsxml1, System.IO.FileMode.Open)
+            fs = New System.IO.FileStream(settingsxml1, System.IO.FileMode.Open)
             Dim rm() As Rooms = CType(dsd.Deserialize(fs), Rooms())
             For Each m In rm
                 Dim lvd As ListViewItem = ListView2.Items.Add(m.rName)
@@ -399,6 +400,7 @@ Partial Public Class Form1
             Next m
             fs.Close()
         Catch ex As Exception : MsgBox("An error has occurred: " & ex.Message)
+            If fs IsNot Nothing Then fs.Close()
         End Try
     End Sub
 

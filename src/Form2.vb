@@ -90,15 +90,15 @@ Public Class Form2
                     Dim outerBounds As Rectangle = GetAllScreenBounds()
 
                     ' Horizontal Fix
-                    If (rc.left + dropWidth) > outerBounds.Width Then
-                        rc.left = outerBounds.Width - dropWidth
+                    If (rc.left + dropWidth) > outerBounds.Right Then
+                        rc.left = outerBounds.Right - dropWidth
                     End If
                     If rc.left < outerBounds.Left Then
                         rc.left = outerBounds.Left
                     End If
 
                     ' Vertical Fix
-                    If (rc.top + dropHeight) > outerBounds.Height Then
+                    If (rc.top + dropHeight) > outerBounds.Bottom Then
                         ' When the list would run off the bottom it opens above the combo box
                         ' instead.
                         rc.top = Me.RectangleToScreen(Me.ClientRectangle).Top - dropHeight
@@ -360,9 +360,9 @@ Public Class Form2
 
         If TypeOf ActiveControl Is TextBox Then
 
-            ' Copy and Cut need more than one selected character. Cut and Paste also need a box
+            ' Copy and Cut need a selection. Cut and Paste also need a box
             ' that is not read-only.
-            If DirectCast(ActiveControl, TextBox).SelectionLength > 1 Then
+            If DirectCast(ActiveControl, TextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
 
@@ -410,7 +410,7 @@ Public Class Form2
 
 
             ' In a RichTextBox, Cut does not check ReadOnly.
-            If DirectCast(ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If DirectCast(ActiveControl, RichTextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 CutToolStripMenuItem.Enabled = True
@@ -510,6 +510,7 @@ Public Class Form2
             g.DrawString(s, f, Brushes.Black, r.X, r.Top)
             ' Fill rectangle to display the color.
             g.FillRectangle(b, r.X + 120, r.Y + 5, r.Width - 20, r.Height - 10)
+            f.Dispose() : b.Dispose()
 
 
         End If
@@ -647,7 +648,7 @@ Public Class Form2
         Dim stemp As String
 
         Dim TickCount As Int64
-        TickCount = Environment.TickCount
+        TickCount = Environment.TickCount And Integer.MaxValue
         Dim mTime As DateTime = DateTime.Now
 
         ' Keeps the suffix at three digits for ticks 10 to 99, so 42 becomes "042". Above 99 the

@@ -198,9 +198,8 @@ Public Class Form3
     ''' </summary>
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf Me.ActiveControl Is TextBox Then
-            ' More than one selected character is required; a single selected character leaves
-            ' Copy and Cut disabled.
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            ' Copy and Cut need a selection; with none they stay disabled.
+            If CType(Me.ActiveControl, TextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 If CType(Me.ActiveControl, TextBox).ReadOnly = False Then
@@ -236,7 +235,7 @@ Public Class Form3
                 SelectAllToolStripMenuItem1.Enabled = False
             End If
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 CutToolStripMenuItem.Enabled = True
@@ -594,9 +593,10 @@ Public Class Form3
     End Sub
 
     Private Sub RSVBoxF1A_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RSVBoxF1.TextChanged
-        ' Each edit re-arms the one-second lookup timer; it switches itself off after a lookup on
-        ' non-empty text. While the box is empty it keeps ticking and leaves IsDuplicate
-        ' unchanged.
+        ' Each edit counts as a duplicate until the one-second lookup timer, re-armed here, has
+        ' checked the new text; it switches itself off after a lookup on non-empty text. While the
+        ' box is empty it keeps ticking.
+        IsDuplicate = True
         RSVT1.Enabled = True
     End Sub
 
@@ -606,7 +606,7 @@ Public Class Form3
             Dim uRSVNum As String = RSVBoxF1.Text
             Dim MyTable As New DataSet
             Dim MyRecCount As Integer
-            Dim Adapter As New OleDbDataAdapter("Select x2 From Rooms WHERE x2 = ?", Form1.MyConnection)
+            Dim Adapter As New OleDbDataAdapter("Select RSVNum From Rooms WHERE RSVNum = ?", Form1.MyConnection)
             Adapter.SelectCommand.Parameters.AddWithValue("?", uRSVNum)
             Adapter.Fill(MyTable, "Rooms")
             ' Any matching row marks the number as a duplicate, and the status label shows it.
@@ -713,15 +713,14 @@ Public Class Form3
                 ' ExecuteNonQuery does not open the connection itself, unlike the adapter's Fill,
                 ' so Form1.MyConnection must already be open here.
                 MyCommand.ExecuteNonQuery()
-            Catch ex As Exception
-                MsgBox("An error has occurred: " & ex.Message)
-            Finally
                 ' change status bar message
                 Form1.ToolStripStatusLabel2.Visible = True
                 Form1.ToolStripStatusLabel2.Text = "Reservation booked...   "
                 Form1.StatusL2.Enabled = True
                 Form1.RoomRead()
                 Me.Close()
+            Catch ex As Exception
+                MsgBox("An error has occurred: " & ex.Message)
             End Try
         End If
     End Sub
@@ -735,7 +734,7 @@ Public Class Form3
         ' get a unique id (string)
         ' the T (but not limit to) variable is referring to a timer
         Dim sTSecs As String
-        Dim tCounter As Long = Environment.TickCount
+        Dim tCounter As Long = Environment.TickCount And Integer.MaxValue
         Dim dtNow As Date = Date.Now
         If tCounter < 100 Then
             sTSecs = CStr(dtNow.Year) & CStr(dtNow.Month) & CStr(dtNow.Day) & CStr(dtNow.Hour) & CStr(dtNow.Minute) & CStr(dtNow.Second) & "0" & CStr(tCounter)

@@ -192,8 +192,8 @@ Public Class Form5
     ''' </summary>
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf ActiveControl Is TextBox Then
-            ' A one-character selection leaves Copy and Cut disabled; it takes at least two.
-            If CType(ActiveControl, TextBox).SelectionLength > 1 Then 'Copy
+            ' Copy and Cut need a selection; with none they stay disabled.
+            If CType(ActiveControl, TextBox).SelectionLength > 0 Then 'Copy
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 ' Cut needs an editable box; Copy also works on read-only text.
@@ -230,7 +230,7 @@ Public Class Form5
                 SelectAllToolStripMenuItem1.Enabled = False
             End If
         ElseIf TypeOf ActiveControl Is RichTextBox Then
-            If CType(ActiveControl, RichTextBox).SelectionLength > 1 Then 'Copy
+            If CType(ActiveControl, RichTextBox).SelectionLength > 0 Then 'Copy
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 'Cut
@@ -297,7 +297,7 @@ Public Class Form5
     ''' 123456 ends the string in "456"; below 100 a "0" is put in front, so 57 ends it in "057".
     ''' </summary>
     Function GetTSecs() As String 'For Date Comparing
-        Dim cTS As Long = Environment.TickCount
+        Dim cTS As Long = Environment.TickCount And Integer.MaxValue
         Dim cTD As System.DateTime = System.DateTime.Now
         If cTS < 100 Then
             GetTSecs = (cTD.Year) & (cTD.Month) & (cTD.Day) & (cTD.Hour) & (cTD.Minute) & (cTD.Second) & "0" & (cTS)
@@ -929,14 +929,13 @@ Public Class Form5
                 ' Unlike the adapter Fill calls, ExecuteNonQuery does not open the connection, so
                 ' Form1.MyConnection must already be open here.
                 myCommand01.ExecuteNonQuery()
-            Catch ex As Exception
-                MsgBox("An error has occured: " & ex.Message)
-            Finally
                 ' Removes the list row by the index captured before the prompt.
                 ListView5.Items.RemoveAt(row)
                 ToolStripStatusLabel1.Visible = True
                 ' StatusL1 hides the "deleted" label after 5 s and stops itself.
                 StatusL1.Enabled = True
+            Catch ex As Exception
+                MsgBox("An error has occured: " & ex.Message)
             End Try
         End If
     End Sub

@@ -225,9 +225,8 @@ Public Class Form6
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf ActiveControl Is TextBox Then
             Dim MyCurrentControl2 As TextBox = ActiveControl
-            ' Copy and Cut need a selection longer than one character, so a single selected
-            ' character leaves them disabled.
-            If MyCurrentControl2.SelectionLength > 1 Then
+            ' Copy and Cut need a selection; with none they stay disabled.
+            If MyCurrentControl2.SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 ' Cut and Paste are withheld from a read-only TextBox, while Copy is not.
@@ -268,7 +267,7 @@ Public Class Form6
 
         ElseIf TypeOf ActiveControl Is RichTextBox Then
             Dim MyCurrentControl1 As RichTextBox = ActiveControl
-            If MyCurrentControl1.SelectionLength > 1 Then
+            If MyCurrentControl1.SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 CutToolStripMenuItem.Enabled = True
@@ -1199,16 +1198,17 @@ Public Class Form6
     End Sub
     ''' <summary>
     ''' This is a second handler on the same event as NumberBoxF1_TextChanged, and both run on every
-    ''' change. This one re-arms the duplicate lookup, which then runs on ValidC1's next tick
-    ''' (interval 1000 ms).
+    ''' change. This one counts the number as a duplicate and re-arms the duplicate lookup, which
+    ''' then runs on ValidC1's next tick (interval 1000 ms).
     ''' </summary>
     Private Sub NumberBoxF1a_TextChanged(sender As System.Object, e As System.EventArgs) Handles NumberBoxF1.TextChanged
+        IsDuplicate = True
         ValidC1.Enabled = True
     End Sub
     ''' <summary>
     ''' Looks up the typed customer number in Customers and sets IsDuplicate and the warning label
     ''' from the row count. With an empty box it does nothing and the timer keeps running, so
-    ''' IsDuplicate keeps its previous value. Update stays disabled in that case anyway, because
+    ''' IsDuplicate stays True. Update stays disabled in that case anyway, because
     ''' ValidT1_Tick requires a number.
     ''' </summary>
     Private Sub ValidC1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ValidC1.Tick
@@ -1306,8 +1306,8 @@ Public Class Form6
 
     '   UPDATE THE CUSTOMER RECORD...
     Private Sub OkayButton1_Click(sender As System.Object, e As System.EventArgs) Handles OkayButton1.Click
-        ' The Finally block closes this window and signals Form1 whether the update succeeded or
-        ' failed.
+        ' Only a successful update closes this window and signals Form1. After an error message
+        ' the typed data stays for another try.
         Try
             ' The record is the one Form5 loaded, keyed on its cTSecs in TSecsBox1. The parameters
             ' follow the "?" placeholders by position.
@@ -1330,12 +1330,11 @@ Public Class Form6
             cmd.Parameters.AddWithValue("?", NotesBoxF2.Text)
             cmd.Parameters.AddWithValue("?", TSecsBox1.Text)
             cmd.ExecuteNonQuery()
-        Catch ex As Exception
-            MsgBox("An error has occurrred: " & ex.Message)
-        Finally
             Form1.ToolStripStatusLabel6.Visible = True
             Form1.StatusL6.Enabled = True
             Me.Close()
+        Catch ex As Exception
+            MsgBox("An error has occurrred: " & ex.Message)
         End Try
     End Sub
 

@@ -150,8 +150,8 @@ Public Class Form7
     ''' </summary>
     Private Sub Timer0_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf Me.ActiveControl Is TextBox Then
-            ' Copy and Cut are offered only when two or more characters are selected.
-            If DirectCast(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            ' Copy and Cut are offered only when some text is selected.
+            If DirectCast(Me.ActiveControl, TextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 If DirectCast(Me.ActiveControl, TextBox).ReadOnly = False Then
@@ -188,7 +188,7 @@ Public Class Form7
             End If
         Else
             If TypeOf Me.ActiveControl Is RichTextBox Then
-                If DirectCast(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+                If DirectCast(Me.ActiveControl, RichTextBox).SelectionLength > 0 Then
                     CopyToolStripMenuItem.Enabled = True
                     CopyToolStripMenuItem1.Enabled = True
                     CutToolStripMenuItem.Enabled = True
@@ -474,6 +474,15 @@ Public Class Form7
                 ToolStripStatusLabel3.Text = "Room deleted...   "
                 StatusL1.Enabled = True
 
+                'Update the ListView
+                ListView7.Items.Clear()
+                Dim li As ListViewItem
+                For i As Integer = 0 To Form1.ListView2.Items.Count - 1
+                    li = ListView7.Items.Add(Form1.ListView2.Items(i).SubItems(0).Text)
+                    li.SubItems.Add(Form1.ListView2.Items(i).SubItems(1).Text)
+                    li = Nothing
+                Next i
+
             End Try
         End If
     End Sub
@@ -501,7 +510,7 @@ Public Class Form7
 
     Function GetTSecs() As String
         'returns current date and time in datetime from text string
-        Dim ns As Long = Environment.TickCount       '# of milliseconds elapsed since the system started.
+        Dim ns As Long = Environment.TickCount And Integer.MaxValue       '# of milliseconds elapsed since the system started.
         Dim d As DateTime = DateTime.Now
         If ns < 100 Then
             ' The tick part is the last three digits of the milliseconds since startup: 123456

@@ -191,9 +191,8 @@ Public Class Form8
 
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         If TypeOf ActiveControl Is TextBox Then
-            ' Copy and Cut need a selection of at least two characters, so a one-character
-            ' selection leaves them disabled. Cut and Paste also require ReadOnly to be False.
-            If CType(ActiveControl, TextBox).SelectionLength > 1 Then
+            ' Copy and Cut need a selection. Cut and Paste also require ReadOnly to be False.
+            If CType(ActiveControl, TextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
 
@@ -236,7 +235,7 @@ Public Class Form8
             ' =============================================================
         ElseIf TypeOf ActiveControl Is RichTextBox Then
 
-            If CType(ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(ActiveControl, RichTextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
 
@@ -351,7 +350,7 @@ Public Class Form8
         Dim datetime1 As DateTime
         Dim outString As String
 
-        ticSecs = Environment.TickCount()
+        ticSecs = Environment.TickCount() And Integer.MaxValue
         datetime1 = DateTime.Now()
 
         ' A TickCount below 100 gets a "0" in front, so 57 becomes "057" and 7 becomes "07".
@@ -927,16 +926,15 @@ Public Class Form8
                 Dim myCommand As New OleDbCommand(CmdText, Form1.MyConnection)
                 myCommand.Parameters.AddWithValue("@RSVSecs", Key1)
                 myCommand.ExecuteNonQuery()
-
-            Catch ex As Exception
-                MsgBox("An error has occured: " & ex.Message)
-                End
-            Finally
-                ' List removal, the status label (shown for 5000 ms) and the Form1.RoomRead
-                ' refresh all run in Finally, after the delete command.
+                ' List removal and the status label (shown for 5000 ms) follow a successful
+                ' delete; the Form1.RoomRead refresh runs in Finally either way.
                 ListView8.Items.RemoveAt(itemNum1)
                 ToolStripStatusLabel1.Visible = True
                 StatusL1.Enabled = True
+
+            Catch ex As Exception
+                MsgBox("An error has occured: " & ex.Message)
+            Finally
                 Call Form1.RoomRead()
 
             End Try

@@ -326,14 +326,14 @@ Public Class Form9
 
     ''' <summary>
     ''' Runs on Timer0's default 100 ms interval to keep the Edit menu and the context menu in step
-    ''' with the focused box. Copy and Cut need a selection longer than one character, and Cut and
+    ''' with the focused box. Copy and Cut need a selection, and Cut and
     ''' Paste also need ReadOnly to be False. Any other control disables all four items.
     ''' </summary>
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
         'Checks if the active control is TextBox 
         If TypeOf Me.ActiveControl Is TextBox Then
             ' Check if there is selected text
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, TextBox).SelectionLength > 0 Then
                 'Enables copy button
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
@@ -387,7 +387,7 @@ Public Class Form9
             'Checks if the active control is RichTextBox
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
             'Check if there is selected text
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 0 Then
                 'Enables copy button
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
@@ -782,13 +782,14 @@ Public Class Form9
     ''' RSVBoxF1 also has RSVBoxF1b_TextChanged, which records undo entries.
     ''' </summary>
     Private Sub RSVBoxF1A_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RSVBoxF1.TextChanged
+        IsDuplicate = True
         RSVT1.Enabled = True
     End Sub
 
     ''' <summary>
     ''' Debounces the lookup. A change in RSVBoxF1 enables this one-second timer, so the query runs
-    ''' after typing pauses, not on every keystroke. While the box is empty nothing is queried and
-    ''' IsDuplicate keeps its previous value.
+    ''' after typing pauses, not on every keystroke. RSVBoxF1A_TextChanged sets IsDuplicate until
+    ''' then, and while the box is empty nothing is queried.
     ''' </summary>
     Private Sub RSVT1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RSVT1.Tick
         If Len(RSVBoxF1.Text) >= 1 Then
@@ -796,11 +797,11 @@ Public Class Form9
             tempRsv = RSVBoxF1.Text
 
             Dim dsCT As New DataSet
-            Dim MyDACT = New OleDbDataAdapter("Select x2 From Rooms WHERE x2 = ?", Form1.MyConnection)
+            Dim MyDACT = New OleDbDataAdapter("Select RSVNum From Rooms WHERE RSVNum = ?", Form1.MyConnection)
             MyDACT.SelectCommand.Parameters.AddWithValue("?", tempRsv)
             MyDACT.Fill(dsCT, "Rooms")
             Dim rowCountCT As Integer = dsCT.Tables("Rooms").Rows.Count()
-            ' Any row whose x2 equals the entered text marks it as duplicate, which keeps Update
+            ' Any row whose RSVNum equals the entered text marks it as duplicate, which keeps Update
             ' disabled through ValidT1_Tick.
             If rowCountCT = 0 Then
                 ToolStripStatusLabel2.Visible = False
@@ -909,15 +910,12 @@ Public Class Form9
                 MyUpdateCommand.Parameters.AddWithValue("?", "0")
                 'Executes INSERT command
                 MyUpdateCommand.ExecuteNonQuery()
-            Catch ex As Exception
-                'Displays error message
-                MsgBox("An error has occurred: " & ex.Message)
-            Finally
                 'Displays status message 
                 Form1.ToolStripStatusLabel2.Visible = True
-                ' Everything from here to Me.Close sits in Finally, so it runs even when the
-                ' insert raised. IsUpdated must be set before Me.Close, because FormClosed reads
-                ' it during that call to decide whether to reinsert the saved row.
+                ' Everything from here to Me.Close runs only after the insert succeeded; a failed
+                ' insert leaves the form open with IsUpdated False. IsUpdated must be set before
+                ' Me.Close, because FormClosed reads it during that call to decide whether to
+                ' reinsert the saved row.
                 Form1.ToolStripStatusLabel2.Text = "Reservation updated...   "
                 Form1.StatusL2.Enabled = True
 
@@ -929,6 +927,9 @@ Public Class Form9
 
                 'Closes this window
                 Me.Close()
+            Catch ex As Exception
+                'Displays error message
+                MsgBox("An error has occurred: " & ex.Message)
             End Try
         End If
     End Sub
@@ -939,7 +940,7 @@ Public Class Form9
     ''' example, month 3, day 7 and hour 9 contribute "379".
     ''' </summary>
     Function GetTSecs() As String
-        Dim t0 As Long = System.Environment.TickCount()
+        Dim t0 As Long = System.Environment.TickCount() And Integer.MaxValue
         Dim dt1 As DateTime = DateTime.Now
         ' A tick count below 100 is prefixed with "0", so 7 gives "07" and 42 gives "042".
         ' Otherwise Right keeps the last three digits, so 123456 gives "456".

@@ -256,9 +256,9 @@ Public Class Preferences1
                 xmlnode.InnerText = RGBBoxC2.Text
             End If
             xmlnode = xmldoc.SelectSingleNode("Data/Set15")
-            ' An empty or "0" box stores 15. That is the same 3 PM that Load shows when Set15 is
-            ' empty.
-            If HourBoxF1.Text = "" Or HourBoxF1.Text = "0" Then
+            ' An empty, "0" or non-numeric box stores 15. That is the same 3 PM that Load shows
+            ' when Set15 is empty.
+            If HourBoxF1.Text = "" Or HourBoxF1.Text = "0" Or Not IsNumeric(HourBoxF1.Text) Then
                 xmlnode.InnerText = "15"
             Else
                 If Label9.Text = "AM" Then
@@ -271,9 +271,9 @@ Public Class Preferences1
                 End If
             End If
             xmlnode = xmldoc.SelectSingleNode("Data/Set16")
-            ' An empty or "0" box stores 10, the same 10 AM that Load falls back to for the
-            ' check-out hour.
-            If HourBoxF2.Text = "" Or HourBoxF2.Text = "0" Then
+            ' An empty, "0" or non-numeric box stores 10, the same 10 AM that Load falls back to
+            ' for the check-out hour.
+            If HourBoxF2.Text = "" Or HourBoxF2.Text = "0" Or Not IsNumeric(HourBoxF2.Text) Then
                 xmlnode.InnerText = "10"
             Else
                 If Label10.Text = "AM" Then
@@ -440,11 +440,11 @@ Public Class Preferences1
         End If
     End Sub
     Private Sub Timer0_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer0.Tick
-        ' This runs at Timer0's default 100 ms interval. Copy and Cut need more than one selected
+        ' This runs at Timer0's default 100 ms interval. Copy and Cut need a selected
         ' character. Cut and Paste also need a writable box, Paste needs text on the clipboard,
         ' and Select All needs any text at all.
         If TypeOf Me.ActiveControl Is TextBox Then      'Updating Copy/Cut context menu
-            If CType(Me.ActiveControl, TextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, TextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 If CType(Me.ActiveControl, TextBox).ReadOnly = False Then
@@ -480,7 +480,7 @@ Public Class Preferences1
                 SelectAllToolStripMenuItem1.Enabled = False
             End If
         ElseIf TypeOf Me.ActiveControl Is RichTextBox Then
-            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 1 Then
+            If CType(Me.ActiveControl, RichTextBox).SelectionLength > 0 Then
                 CopyToolStripMenuItem.Enabled = True
                 CopyToolStripMenuItem1.Enabled = True
                 CutToolStripMenuItem.Enabled = True

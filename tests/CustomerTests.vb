@@ -39,6 +39,12 @@ Public Class CustomerTests
                 a.CountryCombo1.Text = "Canada" : a.CardCombo1.SelectedIndex = 1
                 Pump(400)
                 Assert.True(a.OkayButton1.Enabled)
+                ' A taken number keeps Create disabled before its lookup has run.
+                a.NumberBoxF1.Text = "C7"
+                Pump(400)
+                Assert.False(a.OkayButton1.Enabled)
+                a.NumberBoxF1.Text = "1234567890123456"
+                Pump(1800)
                 a.OkayButton1.PerformClick()
 
                 Dim row As DataRow = Query(f, "Select cNumber, cFirst, cLast, cCity, cCardNum, cYear, cMonth, cDay, cCountry, cCard, cTSecs From Customers WHERE cNumber = ?", "1234567890123456").Rows(0)

@@ -87,6 +87,27 @@ Public Class ReservationTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub BookRoom_RefusesATakenNumber_AndStaysOpenWhenTheInsertFails()
+        Run(Sub(f)
+                AddRoom(f, "Room 101", "R1")
+                AddBooking(f, "R1", Date.Today.AddDays(5), 10, Date.Today.AddDays(5), 15, "A1", "C7", "Ann Lee")
+                Dim b As Form3 = OpenBooking(f, "A1", "C8")
+                b.ListView3.Items(0).Selected = True
+                Pump(1500)
+                Assert.True(b.ToolStripStatusLabel2.Available)
+                Assert.False(b.OkayButton1.Enabled)
+                b.RSVBoxF1.Text = "A2"
+                Pump(1500)
+                Assert.True(b.OkayButton1.Enabled)
+                Query(f, "CREATE TRIGGER refuse BEFORE INSERT ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                b.OkayButton1.PerformClick()
+                Assert.Contains("refused", Messages.Single())
+                Assert.True(b.Visible)
+                Assert.False(f.ToolStripStatusLabel2.Available)
+            End Sub)
+    End Sub
+
     ' Opens Manage reservations from the menu with booking A1 found by its number.
     Private Function FindBooking(ByVal f As Form1) As Form8
         f.ManageReserveToolStripMenuItem.PerformClick()
@@ -118,6 +139,11 @@ Public Class ReservationTests
 
                 SetSetting(f, "Set09", "1")
                 m.ListView8.Items(0).Selected = True
+                Query(f, "CREATE TRIGGER refuse BEFORE DELETE ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                m.DeleteButton1.PerformClick()
+                Assert.Contains("refused", Messages.Single())
+                Assert.Single(m.ListView8.Items)
+                Query(f, "DROP TRIGGER refuse")
                 m.DeleteButton1.PerformClick()
                 Assert.Empty(m.ListView8.Items)
                 Assert.Equal({"A2"}, Query(f, "Select RSVNum From Rooms").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
@@ -165,6 +191,32 @@ Public Class ReservationTests
                 Dim row As DataRow = Query(f, "Select eTsecs, RSVNum From Rooms").Rows.Cast(Of DataRow).Single()
                 Assert.Equal(f.tSecs1980(day1.Year, day1.Month, day1.Day, 17), CLng(row(0)))
                 Assert.Equal("A1", row(1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeReservation_RefusesATakenNumber_AndKeepsTheOriginalWhenTheInsertFails()
+        Run(Sub(f)
+                AddRoom(f, "Room 101", "R1")
+                Dim day1 As Date = Date.Today.AddDays(1)
+                AddBooking(f, "R1", day1, 10, day1, 15, "A1", "C7", "Ann Lee")
+                AddBooking(f, "R1", day1.AddDays(5), 10, day1.AddDays(5), 15, "A2", "C8", "Bob Roe")
+                FindBooking(f).EditButton1.PerformClick()
+                Dim c As Form9 = Forms.Form9
+                c.RSVBoxF1.Text = "A2"
+                Pump(1500)
+                Assert.True(c.ToolStripStatusLabel2.Available)
+                Assert.False(c.OkayButton1.Enabled)
+                c.RSVBoxF1.Text = "A3"
+                Pump(1500)
+                Assert.True(c.OkayButton1.Enabled)
+                Query(f, "CREATE TRIGGER refuse BEFORE INSERT ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                c.OkayButton1.PerformClick()
+                Assert.Contains("refused", Messages.Single())
+                Assert.True(c.Visible)
+                Query(f, "DROP TRIGGER refuse")
+                c.CancelButton1.PerformClick()
+                Assert.Equal({"A1", "A2"}, Query(f, "Select RSVNum From Rooms ORDER BY RSVNum").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
             End Sub)
     End Sub
 

@@ -17,6 +17,15 @@ Public Class RoomTests
                 Assert.Equal({"Suite 1"}, RoomNames(f))
                 Assert.Contains("<rName>Suite 1</rName>", File.ReadAllText(f.settingsxml1))
                 Assert.Equal("Suite 1", f.ListView1.Items(0).Text)
+
+                Using held As New FileStream(f.settingsxml1, FileMode.Open, FileAccess.Read, FileShare.Read)
+                    f.RoomAddToolStripMenuItem.PerformClick()
+                    Forms.Form2.NameBoxF1.Text = "Suite 2"
+                    Pump(400)
+                    Forms.Form2.OkayButton1.PerformClick()
+                End Using
+                ' The failed save and the failed reload each show their error.
+                Assert.Equal(2, Messages.Count)
             End Sub)
     End Sub
 
@@ -81,6 +90,7 @@ Public Class RoomTests
                 m.DeleteButton1.PerformClick()
                 Assert.Equal({"Are you sure you want to delete this room record?"}, Messages)
                 Assert.Equal({"Suite 1"}, RoomNames(f))
+                Assert.Equal({"Suite 1"}, m.ListView7.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                 Assert.DoesNotContain("Suite 2", File.ReadAllText(f.settingsxml1))
             End Sub)
     End Sub

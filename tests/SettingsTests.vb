@@ -52,4 +52,16 @@ Public Class SettingsTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Preferences_StoresTheDefaultHour_ForTextThatIsNoHour()
+        Run(Sub(f)
+                f.PreferencesToolStripMenuItem.PerformClick()
+                Forms.Preferences1.HourBoxF1.Text = "ab" : Forms.Preferences1.Label9.Text = "AM"
+                Forms.Preferences1.OKButton1.PerformClick()
+                Assert.Equal("15", set015)
+                f.PreferencesToolStripMenuItem.PerformClick()
+                Assert.Equal({"3", "PM"}, {Forms.Preferences1.HourBoxF1.Text, Forms.Preferences1.Label9.Text})
+            End Sub)
+    End Sub
+
 End Class
