@@ -87,6 +87,12 @@ Public Class ReservationTests
             End Sub)
     End Sub
 
+    ' Makes the data file refuse every INSERT or DELETE on Rooms with the error "refused", until
+    ' the test drops the trigger "refuse".
+    Private Sub Refuse(ByVal f As Form1, ByVal statement As String)
+        Query(f, "CREATE TRIGGER refuse BEFORE " & statement & " ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+    End Sub
+
     <Fact>
     Public Sub BookRoom_RefusesATakenNumber_AndStaysOpenWhenTheInsertFails()
         Run(Sub(f)
@@ -100,7 +106,7 @@ Public Class ReservationTests
                 b.RSVBoxF1.Text = "A2"
                 Pump(1500)
                 Assert.True(b.OkayButton1.Enabled)
-                Query(f, "CREATE TRIGGER refuse BEFORE INSERT ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                Refuse(f, "INSERT")
                 b.OkayButton1.PerformClick()
                 Assert.Contains("refused", Messages.Single())
                 Assert.True(b.Visible)
@@ -139,7 +145,7 @@ Public Class ReservationTests
 
                 SetSetting(f, "Set09", "1")
                 m.ListView8.Items(0).Selected = True
-                Query(f, "CREATE TRIGGER refuse BEFORE DELETE ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                Refuse(f, "DELETE")
                 m.DeleteButton1.PerformClick()
                 Assert.Contains("refused", Messages.Single())
                 Assert.Single(m.ListView8.Items)
@@ -210,7 +216,7 @@ Public Class ReservationTests
                 c.RSVBoxF1.Text = "A3"
                 Pump(1500)
                 Assert.True(c.OkayButton1.Enabled)
-                Query(f, "CREATE TRIGGER refuse BEFORE INSERT ON Rooms BEGIN SELECT RAISE(ABORT, 'refused'); END")
+                Refuse(f, "INSERT")
                 c.OkayButton1.PerformClick()
                 Assert.Contains("refused", Messages.Single())
                 Assert.True(c.Visible)
