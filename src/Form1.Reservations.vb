@@ -382,8 +382,7 @@ Partial Public Class Form1
     Public Function tSecs1980(ByVal y0 As Integer, ByVal m0 As Integer, ByVal d0 As Integer, ByVal h0 As Integer) As Long
         Dim DefaultDate As DateTime = New DateTime(1980, 1, 1, 0, 0, 0)
         Dim MyDate As DateTime = New DateTime(y0, m0, d0, h0, 0, 0)
-        Dim value As TimeSpan = MyDate.Subtract(DefaultDate)
-        tSecs1980 = value.TotalSeconds
+        tSecs1980 = MyDate.Subtract(DefaultDate).TotalSeconds
     End Function
 
     ''' <summary>

@@ -4,7 +4,6 @@ Imports System.Xml
 Imports System.IO
 Imports System.IO.Path
 Imports System.Data.OleDb
-Imports System.Security.Cryptography.CryptographicException
 Imports System.Threading.Thread
 
 

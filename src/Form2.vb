@@ -632,11 +632,7 @@ Public Class Form2
     End Function
 
     Private Function GetRGBColor(ByVal myColor As Color) As Integer()
-        Dim Cred As Integer = myColor.R
-        Dim Cgreen As Integer = myColor.G
-        Dim Cblue As Integer = myColor.B
-
-        Return New Integer() {Cred, Cgreen, Cblue}
+        Return New Integer() {myColor.R, myColor.G, myColor.B}
     End Function
 
     ''' <summary>

@@ -80,7 +80,7 @@ Public Class Form7
         ' The fade-in timer was stopped first so a close during fade-in cannot raise the opacity
         ' again. This loop blocks the UI for ten steps of 5 ms plus a repaint each.
         For j = 100 To 10 Step -10
-            Me.Opacity = CDbl(j / 100) 'opacity from 100% to 10%
+            Me.Opacity = j / 100 'opacity from 100% to 10%
             Me.Refresh()
             System.Threading.Thread.Sleep(5)
         Next j
@@ -501,11 +501,7 @@ Public Class Form7
     End Function
 
     Private Function GetRGBColor(ByVal myColor As Color) As Integer()
-        Dim iRed, iBlue, iGreen As Integer
-        iRed = CInt(myColor.R)
-        iGreen = CInt(myColor.G)
-        iBlue = CInt(myColor.B)
-        Return New Integer() {iRed, iGreen, iBlue}
+        Return New Integer() {myColor.R, myColor.G, myColor.B}
     End Function
 
     Function GetTSecs() As String
