@@ -391,7 +391,7 @@ Public Class Form8
     End Sub
 
     Private Sub NumberButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumberButton1.Click
-        Call SearchCustomer1(CType(NumberBoxF1, TextBox).Text)
+        Call SearchCustomer1(NumberBoxF1.Text)
     End Sub
 
     ''' <summary>
@@ -444,7 +444,7 @@ Public Class Form8
 
 
     Private Sub FirstButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton1.Click
-        Call SearchCustomer2(CType(NameBoxF1, TextBox).Text)
+        Call SearchCustomer2(NameBoxF1.Text)
     End Sub
 
     Sub SearchCustomer2(ByVal t0 As String)
@@ -486,7 +486,7 @@ Public Class Form8
     End Sub
 
     Private Sub LastButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastButton1.Click
-        Call SearchCustomer3(CType(NameBoxF2, TextBox).Text)
+        Call SearchCustomer3(NameBoxF2.Text)
     End Sub
 
     Sub SearchCustomer3(ByVal t0 As String)
@@ -538,19 +538,19 @@ Public Class Form8
 
         ' A search button is enabled only while its box holds text, so these buttons never start a
         ' search with an empty value.
-        If Len(CType(NumberBoxF1, TextBox).Text) >= 1 Then
+        If Len(NumberBoxF1.Text) >= 1 Then
             NumberButton1.Enabled = True
         Else
             NumberButton1.Enabled = False
         End If
 
-        If Len(CType(NameBoxF1, TextBox).Text) >= 1 Then
+        If Len(NameBoxF1.Text) >= 1 Then
             FirstButton1.Enabled = True
         Else
             FirstButton1.Enabled = False
         End If
 
-        If Len(CType(NameBoxF2, TextBox).Text) >= 1 Then
+        If Len(NameBoxF2.Text) >= 1 Then
             LastButton1.Enabled = True
         Else
             LastButton1.Enabled = False
@@ -961,7 +961,7 @@ Public Class Form8
         If TextPossitionZ1 Then
             TextchangeFlagZ1 = True
             TextPossitionZ1 -= 1
-            CType(NumberBoxF1, TextBox).Text = UndoTableZ1(TextPossitionZ1).uTextZ1
+            NumberBoxF1.Text = UndoTableZ1(TextPossitionZ1).uTextZ1
             CType(NumberBoxF1, TextBoxBase).SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
             CType(NumberBoxF1, TextBoxBase).SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
             CType(NumberBoxF1, TextBoxBase).ScrollToCaret()
@@ -974,7 +974,7 @@ Public Class Form8
         If TextPossitionZ1 < UndoPossitionZ1 Then
             TextchangeFlagZ1 = True
             TextPossitionZ1 += 1
-            CType(NumberBoxF1, TextBox).Text = UndoTableZ1(TextPossitionZ1).uTextZ1
+            NumberBoxF1.Text = UndoTableZ1(TextPossitionZ1).uTextZ1
             CType(NumberBoxF1, TextBoxBase).SelectionStart = UndoTableZ1(TextPossitionZ1).uSelstartZ1
             CType(NumberBoxF1, TextBoxBase).SelectionLength = UndoTableZ1(TextPossitionZ1).uSellengthZ1
             CType(NumberBoxF1, TextBoxBase).ScrollToCaret()
@@ -993,7 +993,7 @@ Public Class Form8
             UndoPossitionZ1 = TextPossitionZ1
             UndoTableZ1(TextPossitionZ1).uSellengthZ1 = CType(NumberBoxF1, TextBoxBase).SelectionLength
             UndoTableZ1(TextPossitionZ1).uSelstartZ1 = CType(NumberBoxF1, TextBoxBase).SelectionStart
-            UndoTableZ1(TextPossitionZ1).uTextZ1 = CType(NumberBoxF1, TextBox).Text
+            UndoTableZ1(TextPossitionZ1).uTextZ1 = NumberBoxF1.Text
         Else
             TextchangeFlagZ1 = False
         End If
@@ -1008,7 +1008,7 @@ Public Class Form8
         If TextPossitionZ2 Then
             TextchangeFlagZ2 = True
             TextPossitionZ2 -= 1
-            CType(NameBoxF1, TextBox).Text = UndoTableZ2(TextPossitionZ2).uTextZ2
+            NameBoxF1.Text = UndoTableZ2(TextPossitionZ2).uTextZ2
             CType(NameBoxF1, TextBoxBase).SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
             CType(NameBoxF1, TextBoxBase).SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
             CType(NameBoxF1, TextBoxBase).ScrollToCaret()
@@ -1021,7 +1021,7 @@ Public Class Form8
         If TextPossitionZ2 < UndoPossitionZ2 Then
             TextchangeFlagZ2 = True
             TextPossitionZ2 += 1
-            CType(NameBoxF1, TextBox).Text = UndoTableZ2(TextPossitionZ2).uTextZ2
+            NameBoxF1.Text = UndoTableZ2(TextPossitionZ2).uTextZ2
             CType(NameBoxF1, TextBoxBase).SelectionStart = UndoTableZ2(TextPossitionZ2).uSelstartZ2
             CType(NameBoxF1, TextBoxBase).SelectionLength = UndoTableZ2(TextPossitionZ2).uSellengthZ2
             CType(NameBoxF1, TextBoxBase).ScrollToCaret()
@@ -1037,7 +1037,7 @@ Public Class Form8
             UndoPossitionZ2 = TextPossitionZ2
             UndoTableZ2(TextPossitionZ2).uSellengthZ2 = CType(NameBoxF1, TextBoxBase).SelectionLength
             UndoTableZ2(TextPossitionZ2).uSelstartZ2 = CType(NameBoxF1, TextBoxBase).SelectionStart
-            UndoTableZ2(TextPossitionZ2).uTextZ2 = CType(NameBoxF1, TextBox).Text
+            UndoTableZ2(TextPossitionZ2).uTextZ2 = NameBoxF1.Text
         Else
             TextchangeFlagZ2 = False
         End If
@@ -1051,7 +1051,7 @@ Public Class Form8
         If TextPossitionZ3 Then
             TextchangeFlagZ3 = True
             TextPossitionZ3 -= 1
-            CType(NameBoxF2, TextBox).Text = UndoTableZ3(TextPossitionZ3).uTextZ3
+            NameBoxF2.Text = UndoTableZ3(TextPossitionZ3).uTextZ3
             CType(NameBoxF2, TextBoxBase).SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
             CType(NameBoxF2, TextBoxBase).SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
             CType(NameBoxF2, TextBoxBase).ScrollToCaret()
@@ -1064,7 +1064,7 @@ Public Class Form8
         If TextPossitionZ3 < UndoPossitionZ3 Then
             TextchangeFlagZ3 = True
             TextPossitionZ3 += 1
-            CType(NameBoxF2, TextBox).Text = UndoTableZ3(TextPossitionZ3).uTextZ3
+            NameBoxF2.Text = UndoTableZ3(TextPossitionZ3).uTextZ3
             CType(NameBoxF2, TextBoxBase).SelectionStart = UndoTableZ3(TextPossitionZ3).uSelstartZ3
             CType(NameBoxF2, TextBoxBase).SelectionLength = UndoTableZ3(TextPossitionZ3).uSellengthZ3
             CType(NameBoxF2, TextBoxBase).ScrollToCaret()
@@ -1080,7 +1080,7 @@ Public Class Form8
             UndoPossitionZ3 = TextPossitionZ3
             UndoTableZ3(TextPossitionZ3).uSellengthZ3 = CType(NameBoxF2, TextBoxBase).SelectionLength
             UndoTableZ3(TextPossitionZ3).uSelstartZ3 = CType(NameBoxF2, TextBoxBase).SelectionStart
-            UndoTableZ3(TextPossitionZ3).uTextZ3 = CType(NameBoxF2, TextBox).Text
+            UndoTableZ3(TextPossitionZ3).uTextZ3 = NameBoxF2.Text
         Else
             TextchangeFlagZ3 = False
         End If
@@ -1102,22 +1102,18 @@ Public Class Form8
             ' Only the focused box among the three is considered. Undo is enabled when that box
             ' has text and history; otherwise it is switched off below.
             If NumberBoxF1.Focused = True Then
-                If CType(NumberBoxF1, TextBox).Text <> "" Then
-                    Dim toto As Integer
+                If NumberBoxF1.Text <> "" Then
                     ' Count on an array never assigned throws, and the Catch then disables Undo.
                     ' That is the state before the first edit.
-                    toto = UndoTableZ1.Count()
-                    If toto >= 1 Then
+                    If UndoTableZ1.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         Excc += 1
                     End If
                 End If
             ElseIf NameBoxF1.Focused = True Then
-                If CType(NameBoxF1, TextBox).Text <> "" Then
-                    Dim toto As Integer
-                    toto = UndoTableZ2.Count()
-                    If toto >= 1 Then
+                If NameBoxF1.Text <> "" Then
+                    If UndoTableZ2.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         Excc += 1
@@ -1125,10 +1121,8 @@ Public Class Form8
                 End If
             ElseIf NameBoxF2.Focused = True Then
 
-                If CType(NameBoxF2, TextBox).Text <> "" Then
-                    Dim toto As Integer
-                    toto = UndoTableZ3.Count()
-                    If toto >= 1 Then
+                If NameBoxF2.Text <> "" Then
+                    If UndoTableZ3.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         Excc += 1
