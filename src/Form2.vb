@@ -731,7 +731,6 @@ Public Class Form2
     Private Sub TUndoT1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles TUndoT1.Tick
         Dim selcountZ1 As Integer
-        Dim count_undoZ1 As Integer
 
         Try
             selcountZ1 = 0
@@ -741,9 +740,7 @@ Public Class Form2
 
                     ' Before the first recorded edit the array is Nothing and Count throws. The
                     ' Catch then leaves both Undo items disabled.
-                    count_undoZ1 = UndoTableZ1.Count
-
-                    If count_undoZ1 >= 1 Then
+                    If UndoTableZ1.Count >= 1 Then
 
                         Me.UndoToolStripMenuItem.Enabled = True
                         Me.UndoToolStripMenuItem1.Enabled = True

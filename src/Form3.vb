@@ -976,8 +976,7 @@ Public Class Form3
             If HourBoxF1.Focused Then
                 ' text box 1
                 If HourBoxF1.Text <> "" Then
-                    Dim c As Integer = UndoTableZ1.Count
-                    If c >= 1 Then
+                    If UndoTableZ1.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         i = i + 1
@@ -986,8 +985,7 @@ Public Class Form3
             ElseIf HourBoxF2.Focused Then
                 ' text box 2
                 If HourBoxF2.Text <> "" Then
-                    Dim c As Integer = UndoTableZ2.Count
-                    If c >= 1 Then
+                    If UndoTableZ2.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         i = i + 1
@@ -996,8 +994,7 @@ Public Class Form3
             ElseIf InfoBoxF1.Focused Then
                 ' text box 3
                 If InfoBoxF1.Text <> "" Then
-                    Dim c As Integer = UndoTableZ3.Count
-                    If c >= 1 Then
+                    If UndoTableZ3.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         i = i + 1
@@ -1006,8 +1003,7 @@ Public Class Form3
             ElseIf RSVBoxF1.Focused Then
                 ' text box 4
                 If RSVBoxF1.Text <> "" Then
-                    Dim c As Integer = UndoTableZ4.Count
-                    If c >= 1 Then
+                    If UndoTableZ4.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         i = i + 1
@@ -1016,8 +1012,7 @@ Public Class Form3
             ElseIf NotesBoxF1.Focused Then
                 ' text box 5
                 If NotesBoxF1.Text <> "" Then
-                    Dim c As Integer = UndoTableZ5.Count
-                    If c >= 1 Then
+                    If UndoTableZ5.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         i = i + 1

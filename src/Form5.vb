@@ -1131,11 +1131,9 @@ Public Class Form5
                 ' Undo is offered only while the box holds text, so it greys out once an undo
                 ' reaches the empty slot 0.
                 If NumberBoxF1.Text <> "" Then
-                    Dim numfiles1 As Integer
                     ' A box that has never been edited still has a Nothing table, and Count on it
                     ' throws; the Catch turns that into Undo disabled.
-                    numfiles1 = UndoTableZ1.Count
-                    If numfiles1 >= 1 Then
+                    If UndoTableZ1.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         iCount2 += 1
@@ -1143,9 +1141,7 @@ Public Class Form5
                 End If
             ElseIf NameBoxF1.Focused = True Then
                 If NameBoxF1.Text <> "" Then
-                    Dim numfiles2 As Integer
-                    numfiles2 = UndoTableZ2.Count
-                    If numfiles2 >= 1 Then
+                    If UndoTableZ2.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         iCount2 += 1
@@ -1153,9 +1149,7 @@ Public Class Form5
                 End If
             ElseIf CityBoxF1.Focused = True Then
                 If CityBoxF1.Text <> "" Then
-                    Dim numfiles3 As Integer
-                    numfiles3 = UndoTableZ3.Count
-                    If numfiles3 >= 1 Then
+                    If UndoTableZ3.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         iCount2 += 1
@@ -1163,9 +1157,7 @@ Public Class Form5
                 End If
             ElseIf NameBoxF2.Focused = True Then
                 If NameBoxF2.Text <> "" Then
-                    Dim numfiles4 As Integer
-                    numfiles4 = UndoTableZ4.Count
-                    If numfiles4 >= 1 Then
+                    If UndoTableZ4.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         iCount2 += 1
@@ -1173,9 +1165,7 @@ Public Class Form5
                 End If
             ElseIf ProvinceBoxF1.Focused = True Then
                 If ProvinceBoxF1.Text <> "" Then
-                    Dim numfiles5 As Integer
-                    numfiles5 = UndoTableZ5.Count
-                    If numfiles5 >= 1 Then
+                    If UndoTableZ5.Count >= 1 Then
                         UndoToolStripMenuItem.Enabled = True
                         UndoToolStripMenuItem1.Enabled = True
                         iCount2 += 1

@@ -575,8 +575,7 @@ Public Class Form7
             Dim i As Integer = 0
             If NameBoxF1.Focused = True AndAlso NameBoxF1.Text <> "" Then
                 'Update Undo menu
-                Dim bound As Integer = UndoTableZ1.Count
-                If bound >= 1 Then
+                If UndoTableZ1.Count >= 1 Then
                     UndoToolStripMenuItem.Enabled = True
                     UndoToolStripMenuItem1.Enabled = True
                     i = i + 1

@@ -836,8 +836,7 @@ Public Class Preferences1
             Dim LengthsCount0 As Integer = 0
             If RoomBoxF1.Focused = True Then
                 If RoomBoxF1.Text <> "" Then
-                    Dim LengthsCountZ1 As Integer = UndoTableZ1.Count()
-                    If LengthsCountZ1 >= 1 Then
+                    If UndoTableZ1.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled() = True
                         UndoToolStripMenuItem1.Enabled() = True
                         LengthsCount0 += 1
@@ -845,8 +844,7 @@ Public Class Preferences1
                 End If
             ElseIf HourBoxF1.Focused = True Then
                 If HourBoxF1.Text <> "" Then
-                    Dim LengthsCountZ2 As Integer = UndoTableZ2.Count()
-                    If LengthsCountZ2 >= 1 Then
+                    If UndoTableZ2.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled() = True
                         UndoToolStripMenuItem1.Enabled() = True
                         LengthsCount0 += 1
@@ -854,8 +852,7 @@ Public Class Preferences1
                 End If
             ElseIf HourBoxF2.Focused = True Then
                 If HourBoxF2.Text <> "" Then
-                    Dim LengthsCountZ3 As Integer = UndoTableZ3.Count()
-                    If LengthsCountZ3 >= 1 Then
+                    If UndoTableZ3.Count() >= 1 Then
                         UndoToolStripMenuItem.Enabled() = True
                         UndoToolStripMenuItem1.Enabled() = True
                         LengthsCount0 += 1
