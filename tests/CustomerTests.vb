@@ -1,4 +1,4 @@
-''' <summary>Jobs 16, 17 and 18: adding, managing and editing customers.</summary>
+''' <summary>Adding, managing and editing customers.</summary>
 Public Class CustomerTests
 
     ' Types one character into a box, as the keyboard does (a WM_CHAR message).

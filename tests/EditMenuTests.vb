@@ -1,4 +1,4 @@
-''' <summary>Job 9: the Edit menus, shown here in Add a room.</summary>
+''' <summary>The Edit menus, shown here in Add a room.</summary>
 Public Class EditMenuTests
 
     <Fact>

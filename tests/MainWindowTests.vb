@@ -1,4 +1,4 @@
-''' <summary>The main window: jobs 2 to 5, 7 and 8, and the date rules the day view rests on.</summary>
+''' <summary>The main window: the day view, booking details, locating the data file, web pages, About, the window's place and size, and the date rules the day view rests on.</summary>
 Public Class MainWindowTests
 
     Private Function Booked(ByVal f As Form1, ByVal hour As Integer) As Boolean

@@ -1,4 +1,4 @@
-''' <summary>Jobs 2, 13, 14 and 15: the day view, booking, managing and changing reservations.</summary>
+''' <summary>The day view, booking, managing and changing reservations.</summary>
 Public Class ReservationTests
 
     ' Opens Book a room from the Reservation menu for tomorrow 3 PM to the day after, 10 AM (the

@@ -1,4 +1,4 @@
-''' <summary>Jobs 11 and 12: adding and managing rooms, and the toolbar's Book button.</summary>
+''' <summary>Adding and managing rooms, and the toolbar's Book button.</summary>
 Public Class RoomTests
 
     Private Function RoomNames(ByVal f As Form1) As String()

@@ -1,4 +1,4 @@
-''' <summary>Job 6, Preferences, and the settings module it rests on.</summary>
+''' <summary>Preferences, and the settings module it rests on.</summary>
 Public Class SettingsTests
 
     <Fact>
